@@ -21,9 +21,8 @@ Public Class Form1
         If My.Application.CommandLineArgs.Count > 0 Then
             'Take command line argument 0 and navigate to it.
             HmpgeTMR.Stop()
-            ' Contains compares whole arguments, so the second branch runs only when some argument
-            ' is exactly "/OPENURL " with its trailing space.
-            If My.Application.CommandLineArgs.Contains("/OPENURL ") = False Then
+            ' The second branch runs when the first argument holds "/OPENURL " before the address.
+            If My.Application.CommandLineArgs.Item(0).Contains("/OPENURL ") = False Then
                 ' Quotes are stripped because a path passed through the "%L" command written by
                 ' associate may arrive quoted.
                 ClnArgs = My.Application.CommandLineArgs.Item(0).Replace("""", "")

@@ -1,0 +1,3 @@
+Public Class Feedback
+
+End Class
