@@ -243,9 +243,11 @@ Public Class Form1
 
 
     ''' <summary>
-    ''' End stops the process at once, without FormClosing events.
+    ''' End stops the process at once, without FormClosing events. The tray icon is hidden first,
+    ''' since under Mono End never returns while it shows.
     ''' </summary>
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
+        NotifyIcon1.Visible = False
         End
     End Sub
 
