@@ -172,14 +172,7 @@ Public Class Form1
         Me.Text = "Loading... - Webby"
 
     End Sub
-    Private Sub Button10_Click(sender As Object, e As EventArgs)
-        Dim NPop As String = InputBox("Please type the URL below:", "Changing Homepage", My.Settings.Homepage)
-        My.Settings.Homepage = NPop
-    End Sub
 
-    Private Sub Button9_Click(sender As Object, e As EventArgs)
-        My.Settings.Homepage = CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).Url.ToString
-    End Sub
 
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles btnHome.Click
         CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).Navigate(My.Settings.Homepage)
@@ -189,14 +182,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button11_Click(sender As Object, e As EventArgs)
-        My.Settings.NewTab = CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).Url.ToString
-    End Sub
 
-    Private Sub Button12_Click(sender As Object, e As EventArgs)
-        Dim NPop As String = InputBox("Please type the URL below:", "Changing New Tab page", My.Settings.NewTab)
-        My.Settings.NewTab = NPop
-    End Sub
 
     ''' <summary>
     ''' Stopping after the first navigation makes this a one-shot startup delay, not a repeating
@@ -232,13 +218,6 @@ Public Class Form1
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs)
-    End Sub
-
-    Private Sub Button15_Click(sender As Object, e As EventArgs)
-        ' This path holds only if the executable file is named after the assembly title.
-        Dim app As String = My.Application.Info.DirectoryPath & "\" & My.Application.Info.Title & ".exe"
-        associate(".html", "HTMLFile", app)
-        associate(".htm", "HTMFile", app)
     End Sub
 
 
