@@ -11,6 +11,14 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub CheckConnectionSetsTheSwitchToConnected()
+        Dim form = ShowForm1()
+        form.sbtnConnection.Value = False
+        form.btnCheckConnection.PerformClick()
+        Assert.Equal("Connected", form.sbtnConnection.Text)
+    End Sub
+
+    <Fact>
     Public Sub NewTabAddsAndSelectsABrowserTabNamedByTheSetting()
         Dim form = ShowForm1()
         form.txtURL.Text = "http://example.com/"
