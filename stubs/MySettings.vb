@@ -1,5 +1,5 @@
 ' Mends ApplicationSettingsBase.Save under Mono, which writes every setting that was neither read
-' from user.config nor changed as an empty value: each value is marked changed before the save.
+' from user.config nor changed as an empty value: each value is assigned again before the save.
 Imports System.Configuration
 
 Namespace My
