@@ -175,6 +175,7 @@ Partial Class Form1
         '
         'btnCTab
         '
+        Me.btnCTab.Enabled = False
         Me.btnCTab.Location = New System.Drawing.Point(864, 16)
         Me.btnCTab.Name = "btnCTab"
         Me.btnCTab.Size = New System.Drawing.Size(108, 23)

@@ -21,14 +21,15 @@ Public Class Form1
         If My.Application.CommandLineArgs.Count > 0 Then
             'Take command line argument 0 and navigate to it.
             HmpgeTMR.Stop()
-            ' The second branch runs when the first argument holds "/OPENURL " before the address.
-            If My.Application.CommandLineArgs.Item(0).Contains("/OPENURL ") = False Then
+            ' The second branch runs when the first argument starts with "/OPENURL", with the address
+            ' after it in the same argument or in the next one.
+            If My.Application.CommandLineArgs.Item(0).StartsWith("/OPENURL") = False Then
                 ' Quotes are stripped because a path passed through the "%L" command written by
                 ' associate may arrive quoted.
                 ClnArgs = My.Application.CommandLineArgs.Item(0).Replace("""", "")
                 CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).Navigate(ClnArgs)
             Else
-                ClnArgs = My.Application.CommandLineArgs.Item(0).Replace("/OPENURL ", "")
+                ClnArgs = String.Join(" ", My.Application.CommandLineArgs).Replace("/OPENURL ", "")
                 CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).Navigate(ClnArgs)
             End If
 
@@ -44,7 +45,7 @@ Public Class Form1
         Else
             sbtnConnection.Value = True
         End If
-        ' This applies only to WebBrowser1. Tabs created later keep the default setting.
+        ' This applies to WebBrowser1. Tabs created later take the setting when New Tab makes them.
         If My.Settings.SES = True Then
             WebBrowser1.ScriptErrorsSuppressed = True
         Else
@@ -107,14 +108,17 @@ Public Class Form1
 
         Dim textBox As New WebBrowser()
         textBox.Dock = DockStyle.Fill
+        textBox.ScriptErrorsSuppressed = My.Settings.SES
         ' The browser must be the panel's first control, because every handler reaches it through
         ' Controls(0).
         panel.Controls.Add(textBox)
         Me.TabControl1.SelectedTab = tab
-        ' Every tab shares these handlers, and they read the selected tab rather than the sender.
+        ' Every tab shares these handlers. They read the selected tab, except that Navigated names
+        ' the sender's own tab.
         ' Navigating is not hooked here, so only WebBrowser1 sets the "Loading..." title.
         AddHandler textBox.DocumentCompleted, AddressOf WebBrowser1_DocumentCompleted
         AddHandler textBox.Navigated, AddressOf WebBrowser1_Navigated
+        textBox.Navigate(My.Settings.NewTab)
 
         txtURL.Text = ""
 
@@ -127,7 +131,10 @@ Public Class Form1
         ' too.
         Me.TabControl1.Tabs.Remove(t)
         Me.TabControl1.Controls.Remove(t.AttachedControl)
+        t.AttachedControl.Dispose()
         Me.TabControl1.RecalcLayout()
+        ' The last tab stays, since every handler reaches the browser through the selected tab.
+        btnCTab.Enabled = Me.TabControl1.Tabs.Count > 1
 
 
 
@@ -145,27 +152,33 @@ Public Class Form1
                 Dim ImgLnk As String = "http://" & SiteItem.Host & "/favicon.ico"
                 Dim wb_request As WebRequest = WebRequest.Create(ImgLnk)
 
-                Dim wb_response As HttpWebResponse = wb_request.GetResponse()
-                Dim str_stream As Stream = wb_response.GetResponseStream()
+                Using wb_response As HttpWebResponse = wb_request.GetResponse()
+                    Dim str_stream As Stream = wb_response.GetResponseStream()
 
-                Dim str_image As Image = Image.FromStream(str_stream)
+                    ' The copy keeps the icon once the response and its stream are closed.
+                    Dim str_image As Image = New Bitmap(Image.FromStream(str_stream))
 
-                Me.TabControl1.SelectedTab.Image = str_image
-                Me.picIcon.Image = str_image
+                    Me.TabControl1.SelectedTab.Image = str_image
+                    Me.picIcon.Image = str_image
+                End Using
             End If
 
         Catch ex As Exception
             ' Any other failure, including a relative address that Uri cannot parse, is dropped
-            ' silently and leaves the previous icon showing.
-            If ex.Message = "Page not found." Then
-                MsgBox("No Icon For this page.")
-            End If
+            ' silently. Either way the previous site's icon is cleared.
+            Me.TabControl1.SelectedTab.Image = Nothing
+            Me.picIcon.Image = Nothing
+            Using wb_error As HttpWebResponse = TryCast(TryCast(ex, WebException)?.Response, HttpWebResponse)
+                If wb_error?.StatusCode = HttpStatusCode.NotFound Then
+                    MsgBox("No Icon For this page.")
+                End If
+            End Using
         End Try
 
     End Sub
     Private Sub WebBrowser1_Navigated(sender As Object, e As WebBrowserNavigatedEventArgs) Handles WebBrowser1.Navigated
         Me.Text = CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).DocumentTitle & " - Webby"
-        Me.TabControl1.SelectedTab.Text = CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).DocumentTitle
+        CType(CType(sender, WebBrowser).Parent, TabControlPanel).TabItem.Text = CType(sender, WebBrowser).DocumentTitle
 
     End Sub
     Private Sub WebBrowser1_Navigating(sender As Object, e As WebBrowserNavigatingEventArgs) Handles WebBrowser1.Navigating

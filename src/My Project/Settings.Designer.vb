@@ -76,7 +76,7 @@ Namespace My
         End Property
 
         <Global.System.Configuration.UserScopedSettingAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("New Tab")>
+         Global.System.Configuration.DefaultSettingValueAttribute("about:blank")>
         Public Property NewTab() As String
             Get
                 Return CType(Me("NewTab"), String)

@@ -33,8 +33,9 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub CloseCurrentTabRemovesTheSelectedTab()
+    Public Sub CloseCurrentTabRemovesTheSelectedTabButNeverTheLast()
         Dim form = ShowForm1()
+        Assert.False(form.btnCTab.Enabled)
         form.btnNTab.PerformClick()
         Dim added = form.TabControl1.SelectedTab
         form.btnCTab.PerformClick()
@@ -42,6 +43,7 @@ Public Class MainWindowTests
         Assert.False(form.TabControl1.Controls.Contains(added.AttachedControl))
         Assert.Same(form.TabItem1, form.TabControl1.SelectedTab)
         Assert.True(form.TabControlPanel1.Visible)
+        Assert.False(form.btnCTab.Enabled)
     End Sub
 
     <Fact>
