@@ -80,27 +80,27 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles btnGo.Click
+    Private Sub btnGo_Click(sender As Object, e As EventArgs) Handles btnGo.Click
         CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).Navigate(txtURL.Text)
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnBack.Click
+    Private Sub btnBack_Click(sender As Object, e As EventArgs) Handles btnBack.Click
         CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).GoBack()
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btnForward.Click
+    Private Sub btnForward_Click(sender As Object, e As EventArgs) Handles btnForward.Click
         CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).GoForward()
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles btnStop.Click
+    Private Sub btnStop_Click(sender As Object, e As EventArgs) Handles btnStop.Click
         CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).Stop()
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles btnRefresh.Click
+    Private Sub btnRefresh_Click(sender As Object, e As EventArgs) Handles btnRefresh.Click
         CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).Refresh()
     End Sub
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles btnNTab.Click
+    Private Sub btnNTab_Click(sender As Object, e As EventArgs) Handles btnNTab.Click
         ' Create a new tab...  
         btnCTab.Enabled = True
         Dim tab As TabItem = Me.TabControl1.CreateTab(My.Settings.NewTab)
@@ -125,7 +125,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles btnCTab.Click
+    Private Sub btnCTab_Click(sender As Object, e As EventArgs) Handles btnCTab.Click
         Dim t As TabItem = Me.TabControl1.SelectedTab
         ' The tab and its panel are removed separately so the panel's browser leaves the control
         ' too.
@@ -187,11 +187,11 @@ Public Class Form1
     End Sub
 
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles btnHome.Click
+    Private Sub btnHome_Click(sender As Object, e As EventArgs) Handles btnHome.Click
         CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).Navigate(My.Settings.Homepage)
     End Sub
 
-    Private Sub TextBox1_Click(sender As Object, e As EventArgs) Handles txtURL.Click
+    Private Sub txtURL_Click(sender As Object, e As EventArgs) Handles txtURL.Click
 
     End Sub
 
@@ -211,11 +211,11 @@ Public Class Form1
         Return My.Computer.Network.IsAvailable
     End Function
 
-    Private Sub SwitchButton1_Click(sender As Object, e As EventArgs) Handles sbtnConnection.Click
+    Private Sub sbtnConnection_Click(sender As Object, e As EventArgs) Handles sbtnConnection.Click
 
     End Sub
 
-    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles btnCheckConnection.Click
+    Private Sub btnCheckConnection_Click(sender As Object, e As EventArgs) Handles btnCheckConnection.Click
         If IsConnected() = False Then
             MsgBox("You are not connected to the internet. Webby has loaded some information in the browser screen for you.", MsgBoxStyle.Exclamation, "Internet Connection")
             CType(TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).Navigate(Application.StartupPath + "\NotConnected.html")
@@ -252,23 +252,23 @@ Public Class Form1
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub Button10_Click_1(sender As Object, e As EventArgs) Handles btnSettings.Click
+    Private Sub btnSettings_Click(sender As Object, e As EventArgs) Handles btnSettings.Click
         Settings.Show()
     End Sub
 
-    Private Sub Button9_Click_1(sender As Object, e As EventArgs) Handles btnSysTray.Click
+    Private Sub btnSysTray_Click(sender As Object, e As EventArgs) Handles btnSysTray.Click
         ' The tray icon stays visible, and its menu or a double-click brings the form back.
         Me.Hide()
     End Sub
 
-    Private Sub Button11_Click_1(sender As Object, e As EventArgs) Handles btnFeedback.Click
+    Private Sub btnFeedback_Click(sender As Object, e As EventArgs) Handles btnFeedback.Click
         Feedback.Show()
     End Sub
 
     ''' <summary>
-    ''' This handles KeyDown despite its name. Enter submits the address like Go.
+    ''' Enter submits the address like Go.
     ''' </summary>
-    Private Sub txtURL_KeyPress(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtURL.KeyDown
+    Private Sub txtURL_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtURL.KeyDown
         If (e.KeyCode = Keys.Enter) Then
             btnGo.PerformClick()
         End If

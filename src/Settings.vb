@@ -1,24 +1,24 @@
 Public Class Settings
 
-    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles btnChangeHomepage.Click
+    Private Sub btnChangeHomepage_Click(sender As Object, e As EventArgs) Handles btnChangeHomepage.Click
         Dim NPop As String = InputBox("Please type the URL below:", "Changing Homepage", My.Settings.Homepage)
         My.Settings.Homepage = NPop
     End Sub
 
-    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles btnCurrentHomepage.Click
+    Private Sub btnCurrentHomepage_Click(sender As Object, e As EventArgs) Handles btnCurrentHomepage.Click
         My.Settings.Homepage = CType(Form1.TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).Url.ToString
     End Sub
 
-    Private Sub Button11_Click(sender As Object, e As EventArgs) Handles btnCurrentNewTab.Click
+    Private Sub btnCurrentNewTab_Click(sender As Object, e As EventArgs) Handles btnCurrentNewTab.Click
         My.Settings.NewTab = CType(Form1.TabControl1.SelectedTab.AttachedControl.Controls(0), WebBrowser).Url.ToString
     End Sub
 
-    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles btnChangeNewTab.Click
+    Private Sub btnChangeNewTab_Click(sender As Object, e As EventArgs) Handles btnChangeNewTab.Click
         Dim NPop As String = InputBox("Please type the URL below:", "Changing New Tab page", My.Settings.NewTab)
         My.Settings.NewTab = NPop
     End Sub
 
-    Private Sub Button15_Click(sender As Object, e As EventArgs) Handles btnAssociate.Click
+    Private Sub btnAssociate_Click(sender As Object, e As EventArgs) Handles btnAssociate.Click
         ' This path holds only if the executable file is named after the assembly title.
         Dim app As String = My.Application.Info.DirectoryPath & "\" & My.Application.Info.Title & ".exe"
         Form1.associate(".html", "HTMLFile", app)
