@@ -106,19 +106,19 @@ Public Class Form1
         Dim tab As TabItem = Me.TabControl1.CreateTab(My.Settings.NewTab)
         Dim panel As TabControlPanel = CType(tab.AttachedControl, TabControlPanel)
 
-        Dim textBox As New WebBrowser()
-        textBox.Dock = DockStyle.Fill
-        textBox.ScriptErrorsSuppressed = My.Settings.SES
+        Dim browser As New WebBrowser()
+        browser.Dock = DockStyle.Fill
+        browser.ScriptErrorsSuppressed = My.Settings.SES
         ' The browser must be the panel's first control, because every handler reaches it through
         ' Controls(0).
-        panel.Controls.Add(textBox)
+        panel.Controls.Add(browser)
         Me.TabControl1.SelectedTab = tab
         ' Every tab shares these handlers. They read the selected tab, except that Navigated names
         ' the sender's own tab.
         ' Navigating is not hooked here, so only WebBrowser1 sets the "Loading..." title.
-        AddHandler textBox.DocumentCompleted, AddressOf WebBrowser1_DocumentCompleted
-        AddHandler textBox.Navigated, AddressOf WebBrowser1_Navigated
-        textBox.Navigate(My.Settings.NewTab)
+        AddHandler browser.DocumentCompleted, AddressOf WebBrowser1_DocumentCompleted
+        AddHandler browser.Navigated, AddressOf WebBrowser1_Navigated
+        browser.Navigate(My.Settings.NewTab)
 
         txtURL.Text = ""
 

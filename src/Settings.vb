@@ -1,8 +1,8 @@
 Public Class Settings
 
     Private Sub btnChangeHomepage_Click(sender As Object, e As EventArgs) Handles btnChangeHomepage.Click
-        Dim NPop As String = InputBox("Please type the URL below:", "Changing Homepage", My.Settings.Homepage)
-        My.Settings.Homepage = NPop
+        Dim NewUrl As String = InputBox("Please type the URL below:", "Changing Homepage", My.Settings.Homepage)
+        My.Settings.Homepage = NewUrl
     End Sub
 
     Private Sub btnCurrentHomepage_Click(sender As Object, e As EventArgs) Handles btnCurrentHomepage.Click
@@ -14,8 +14,8 @@ Public Class Settings
     End Sub
 
     Private Sub btnChangeNewTab_Click(sender As Object, e As EventArgs) Handles btnChangeNewTab.Click
-        Dim NPop As String = InputBox("Please type the URL below:", "Changing New Tab page", My.Settings.NewTab)
-        My.Settings.NewTab = NPop
+        Dim NewUrl As String = InputBox("Please type the URL below:", "Changing New Tab page", My.Settings.NewTab)
+        My.Settings.NewTab = NewUrl
     End Sub
 
     Private Sub btnAssociate_Click(sender As Object, e As EventArgs) Handles btnAssociate.Click
